@@ -201,7 +201,7 @@ Public Class Form2
         "18 TRENTO" & vbCrLf &
         "19 UMBRIA" & vbCrLf &
         "20 VALLE D'AOSTA" & vbCrLf &
-        "21 VENETO"
+        "21 VENETO" & vbCrLf
         linee = Split(appo, vbCrLf)
         For k = 0 To UBound(linee) - 1
             ListBox3.Items.Add(linee(k))
